@@ -1,0 +1,60 @@
+Partial Class frmOptions
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents lnkGotoGetAdjustHijri As System.Windows.Forms.LinkLabel
+    Friend WithEvents lnkGotoAdjustHijriFolder As System.Windows.Forms.LinkLabel
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents grpContentLoadBackup As System.Windows.Forms.GroupBox
+    Friend WithEvents btnOkLoadBackUp As System.Windows.Forms.Button
+    Friend WithEvents chkLoadBackupTask As System.Windows.Forms.CheckBox
+    Friend WithEvents chkLoadBackupMemo As System.Windows.Forms.CheckBox
+    Friend WithEvents chkLoadBackupEvent As System.Windows.Forms.CheckBox
+    Friend WithEvents btnLoadBackup As System.Windows.Forms.Button
+    Friend WithEvents chkLoadBackupCities As System.Windows.Forms.CheckBox
+    Friend WithEvents chkSaveBackupCities As System.Windows.Forms.CheckBox
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents trvOptionList As System.Windows.Forms.TreeView
+    Friend WithEvents panelGeneral As System.Windows.Forms.Panel
+    Friend WithEvents panelDeskCal As System.Windows.Forms.Panel
+    Friend WithEvents panelOughat As System.Windows.Forms.Panel
+    Friend WithEvents panelMonthCal As System.Windows.Forms.Panel
+    Friend WithEvents panelContent As System.Windows.Forms.Panel
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents cmbOughatCalcMethod As System.Windows.Forms.ComboBox
+    Friend WithEvents cmbAsrCalcMethod As System.Windows.Forms.ComboBox
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents grpDeskCalGeneral As System.Windows.Forms.GroupBox
+    Friend WithEvents grpOughatGeneral As System.Windows.Forms.GroupBox
+    Friend WithEvents grpOughatManageCities As System.Windows.Forms.GroupBox
+    Friend WithEvents cmbSysTrayIcon As System.Windows.Forms.ComboBox
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents cmbTimeZone As System.Windows.Forms.ComboBox
+    Friend WithEvents chkUseDayLightSaving As System.Windows.Forms.CheckBox
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents cmbShowDoa As System.Windows.Forms.ComboBox
+    Friend WithEvents lblShowDoa As System.Windows.Forms.Label
+    Friend WithEvents lnkPrayTimes As System.Windows.Forms.LinkLabel
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents chkSoundAlarmHas As System.Windows.Forms.CheckBox
+    Friend WithEvents chkSoundDoaHas As System.Windows.Forms.CheckBox
+    Friend WithEvents chkSoundAzanHas As System.Windows.Forms.CheckBox
+    Friend WithEvents txtOughatMaghribAngle As System.Windows.Forms.TextBox
+    Friend WithEvents txtOughatFajrAngle As System.Windows.Forms.TextBox
+    Friend WithEvents txtOughatIshaAngle As System.Windows.Forms.TextBox
+    Friend WithEvents lblOughatFajrAngle As System.Windows.Forms.Label
+    Friend WithEvents lblOughatIshaAngle As System.Windows.Forms.Label
+    Friend WithEvents lblOughatMaghribAngle As System.Windows.Forms.Label
+    Friend WithEvents btnOughatSaveCostumMethod As System.Windows.Forms.Button
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents chkDeskCalShowAzanSob As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDeskCalShowTolou As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDeskCalShowAzanZohr As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDeskCalShowGhoroub As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDeskCalShowMidNight As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDeskCalShowAzanIsha As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDeskCalShowAzanAsr As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDeskCalShowAzanMaghreb As System.Windows.Forms.CheckBox
+
+End Class
