@@ -27,6 +27,19 @@ Friend Module ShamsiDate
         Dim YearLenght_ As Integer
     End Structure
 
+    ''' <summary>
+    ''' Weekdays numbered as JalaliDate.Weekday_ counts them, from Saturday 0 to Friday 6.
+    ''' </summary>
+    Public Enum DayOfWeek_ As Short
+        Saturday
+        Sunday
+        Monday
+        Tuesday
+        Wednesday
+        Thursday
+        Friday
+    End Enum
+
     Public CurrentDate As Date
     Public CurrentJalaliDate As JalaliDate
 

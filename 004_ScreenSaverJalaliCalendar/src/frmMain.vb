@@ -63,12 +63,13 @@ Public Class frmMain
    Dim m_yPos As Integer
    Private Sub frmMain_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles picBox.MouseMove, Me.MouseMove
       ' The first move after zero only records the position. After that, a jump of more than 3
-      ' pixels closes the form.
-      If m_xPos > 0 And m_yPos > 0 And (Math.Abs(e.X - m_xPos) > 3 Or Math.Abs(e.Y - m_yPos) > 3) Then
+      ' pixels closes the form. The pointer's screen position is compared, since the form being
+      ' maximized under a still pointer also raises MouseMove with other client coordinates.
+      If m_xPos > 0 And m_yPos > 0 And (Math.Abs(MousePosition.X - m_xPos) > 3 Or Math.Abs(MousePosition.Y - m_yPos) > 3) Then
          Me.Close()
       End If
-      m_xPos = e.X
-      m_yPos = e.Y
+      m_xPos = MousePosition.X
+      m_yPos = MousePosition.Y
    End Sub
 
    Private Function IsHolidayEvent(ByVal theDate As Date, ByVal jDate As ShamsiDate.JalaliDate) As Boolean
@@ -157,7 +158,7 @@ Public Class frmMain
          graphicTemp.DrawImage(My.Resources.otherdayBG, picBox.Width - 310, currTopPos, My.Resources.otherdayBG.Width, OtherDayHeight)
          currTopPos = currTopPos + OtherDayHeight
       Next
-      graphicTemp.DrawImage(My.Resources.todayBG, picBox.Width - 300, (picBox.Height - My.Resources.todayBG.Height) / 2, My.Resources.todayBG.Width, My.Resources.todayBG.Height)
+      graphicTemp.DrawImage(My.Resources.todayBG, picBox.Width - 300, (picBox.Height - My.Resources.todayBG.Height) \ 2, My.Resources.todayBG.Width, My.Resources.todayBG.Height)
 
       For i = 1 To NumOfDays
          pDate = ShamsiDate.To_Hejri(DateAdd(DateInterval.Day, CInt(i - NumOfTop), DateTime.Today))

@@ -48,7 +48,7 @@ Namespace My
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.Configuration.SettingsManageabilityAttribute(Global.System.Configuration.SettingsManageability.Roaming),  _
          Global.System.Configuration.DefaultSettingValueAttribute(""),  _
-         Global.System.Configuration.SettingsProviderAttribute(GetType(Global.PortableSettingsProvider))>  _
+         Global.System.Configuration.SettingsProviderAttribute(GetType(Global.ScreenSaver_JalaliCalendar.PortableSettingsProvider))>  _
         Public Property PicturePath() As String
             Get
                 Return CType(Me("PicturePath"),String)
@@ -62,7 +62,7 @@ Namespace My
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.Configuration.SettingsManageabilityAttribute(Global.System.Configuration.SettingsManageability.Roaming),  _
          Global.System.Configuration.DefaultSettingValueAttribute("5"),  _
-         Global.System.Configuration.SettingsProviderAttribute(GetType(Global.PortableSettingsProvider))>  _
+         Global.System.Configuration.SettingsProviderAttribute(GetType(Global.ScreenSaver_JalaliCalendar.PortableSettingsProvider))>  _
         Public Property TimeInterval() As Integer
             Get
                 Return CType(Me("TimeInterval"),Integer)
@@ -76,7 +76,7 @@ Namespace My
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.Configuration.SettingsManageabilityAttribute(Global.System.Configuration.SettingsManageability.Roaming),  _
          Global.System.Configuration.DefaultSettingValueAttribute("11"),  _
-         Global.System.Configuration.SettingsProviderAttribute(GetType(Global.PortableSettingsProvider))>  _
+         Global.System.Configuration.SettingsProviderAttribute(GetType(Global.ScreenSaver_JalaliCalendar.PortableSettingsProvider))>  _
         Public Property NOfDays() As Integer
             Get
                 Return CType(Me("NOfDays"),Integer)
@@ -90,7 +90,7 @@ Namespace My
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.Configuration.SettingsManageabilityAttribute(Global.System.Configuration.SettingsManageability.Roaming),  _
          Global.System.Configuration.DefaultSettingValueAttribute("تصادفی"),  _
-         Global.System.Configuration.SettingsProviderAttribute(GetType(Global.PortableSettingsProvider))>  _
+         Global.System.Configuration.SettingsProviderAttribute(GetType(Global.ScreenSaver_JalaliCalendar.PortableSettingsProvider))>  _
         Public Property ChangeMode() As String
             Get
                 Return CType(Me("ChangeMode"),String)

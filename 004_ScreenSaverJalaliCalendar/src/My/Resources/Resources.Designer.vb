@@ -1,0 +1,43 @@
+Option Strict On
+Option Explicit On
+
+
+Namespace My.Resources
+
+    '''<summary>
+    '''  A strongly-typed resource class, for looking up localized strings, etc.
+    '''</summary>
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
+     Global.Microsoft.VisualBasic.HideModuleNameAttribute()> _
+    Friend Module Resources
+
+        Private resourceMan As Global.System.Resources.ResourceManager
+
+        Friend ReadOnly Property ResourceManager() As Global.System.Resources.ResourceManager
+            Get
+                If Object.ReferenceEquals(resourceMan, Nothing) Then
+                    resourceMan = New Global.System.Resources.ResourceManager("ScreenSaver_JalaliCalendar.Resources", GetType(Resources).Assembly)
+                End If
+                Return resourceMan
+            End Get
+        End Property
+
+        Friend ReadOnly Property monitor_on() As System.Drawing.Icon
+            Get
+                Return CType(ResourceManager.GetObject("monitor_on"), System.Drawing.Icon)
+            End Get
+        End Property
+
+        Friend ReadOnly Property otherdayBG() As System.Drawing.Bitmap
+            Get
+                Return CType(ResourceManager.GetObject("otherdayBG"), System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property todayBG() As System.Drawing.Bitmap
+            Get
+                Return CType(ResourceManager.GetObject("todayBG"), System.Drawing.Bitmap)
+            End Get
+        End Property
+    End Module
+End Namespace
