@@ -25,6 +25,11 @@ Friend Class Dialogs
         Next
     End Sub
 
+    '''<summary>Raises a control's KeyDown as a key press on it does.</summary>
+    Public Shared Sub PressKey(c As Control, key As Keys)
+        GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {New KeyEventArgs(key)})
+    End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
         tmr.Dispose()
     End Sub

@@ -1,5 +1,4 @@
 Imports System.IO
-Imports System.Reflection
 Imports System.Xml
 Imports Xunit
 Imports Saver = ScreenSaver_JalaliCalendar
@@ -55,10 +54,6 @@ Public Class ScreenSaverTests
         Return n
     End Function
 
-    Private Shared Sub PressKey(f As Form, key As Keys)
-        GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {New KeyEventArgs(key)})
-    End Sub
-
     Private Shared ReadOnly TodayIsFriday As Boolean = Date.Today.DayOfWeek = DayOfWeek.Friday
 
     <Fact>
@@ -71,9 +66,9 @@ Public Class ScreenSaverTests
                 ' Eleven days always hold a Friday, drawn in the holiday colour.
                 Assert.True(CountPixels(first, f.lblHoliday.ForeColor) > 0)
                 Assert.Equal(Not TodayIsFriday, CountPixels(first, f.lblToday.ForeColor) > 0)
-                PressKey(f, Keys.Right)
+                Dialogs.PressKey(f, Keys.Right)
                 Assert.NotSame(first, f.picBox.Image)
-                PressKey(f, Keys.Space)
+                Dialogs.PressKey(f, Keys.Space)
                 Assert.False(f.Visible)
             End Sub)
     End Sub

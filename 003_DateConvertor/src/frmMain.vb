@@ -47,6 +47,7 @@ Public Class frmMain
         ' Fills the min/max supported date fields that PrintHelp reads. It must run before
         ' anything displays those bounds.
         ConvertFunctions.CalculateMinMaxDateSuported()  'محاسبه کوچکترین و بزرگترین تاریخ های قابل استفاده
+        PrintHelp()
         txtHelp.Text = My.Resources.Help
     End Sub
     Private Sub btnDeleteAll_Click(sender As System.Object, e As System.EventArgs) Handles btnDeleteAll.Click
@@ -248,12 +249,12 @@ Public Class frmMain
             ' A second date earlier than the first leaves the result label unchanged.
             If minutesDiff < 0 Then Exit Sub
             If cmbDateDiffCalType.SelectedIndex = 0 Then 'تقویم خورشیدی
-                ' The display subtracts 1 from year, month and day, so this anchor has to be read
-                ' as 1/1/1 00:00 in this calendar. The elapsed minutes are laid out from that
+                ' The display subtracts 1 from year, month and day, so the anchor is 1/1/1 00:00
+                ' in this calendar. The elapsed minutes are laid out from that
                 ' point, which means month lengths come from the start of the calendar, not from
                 ' the span between the two dates. CInt throws for more than 2,147,483,647 minutes,
                 ' and the Catch below then exits.
-                diffdate = MyPersianCalendar.AddMinutes(New Date(622, 3, 21, 0, 0, 0), CInt(minutesDiff))
+                diffdate = MyPersianCalendar.AddMinutes(MyPersianCalendar.ToDateTime(1, 1, 1, 0, 0, 0, 0), CInt(minutesDiff))
                 ' The calendar fields of both dates are passed, so months and years are counted in
                 ' the selected calendar rather than in Gregorian.
                 monthsDiff = ConvertFunctions.MyDatDiff(DateInterval.Month, MyPersianCalendar.GetYear(fromDate), MyPersianCalendar.GetMonth(fromDate), MyPersianCalendar.GetDayOfMonth(fromDate), MyPersianCalendar.GetYear(toDate), MyPersianCalendar.GetMonth(toDate), MyPersianCalendar.GetDayOfMonth(toDate))

@@ -1,0 +1,37 @@
+Option Strict On
+Option Explicit On
+
+
+Namespace My.Resources
+
+    '''<summary>
+    '''  A strongly-typed resource class, for looking up localized strings, etc.
+    '''</summary>
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
+     Global.Microsoft.VisualBasic.HideModuleNameAttribute()> _
+    Friend Module Resources
+
+        Private resourceMan As Global.System.Resources.ResourceManager
+
+        Friend ReadOnly Property ResourceManager() As Global.System.Resources.ResourceManager
+            Get
+                If Object.ReferenceEquals(resourceMan, Nothing) Then
+                    resourceMan = New Global.System.Resources.ResourceManager("DateConvertor.Resources", GetType(Resources).Assembly)
+                End If
+                Return resourceMan
+            End Get
+        End Property
+
+        Friend ReadOnly Property Help() As String
+            Get
+                Return ResourceManager.GetString("Help")
+            End Get
+        End Property
+
+        Friend ReadOnly Property icon() As System.Drawing.Icon
+            Get
+                Return CType(ResourceManager.GetObject("icon"), System.Drawing.Icon)
+            End Get
+        End Property
+    End Module
+End Namespace
