@@ -274,7 +274,7 @@ Module Functions
             If images.Count <= 0 Then Return My.Resources.DesktopBackgroundBG
             ' Seeded from the seconds since midnight, rounded, so calls within the same second
             ' pick the same image.
-            Dim useThis As New Random(CInt(Timer()))
+            Dim useThis As New Random(CInt(DateAndTime.Timer))
             filePath = images.Item(useThis.Next(0, images.Count))
         Else
             filePath = strFileName
@@ -297,7 +297,7 @@ Module Functions
             ' An empty folder gives the desktop background, while a load failure below gives the
             ' month background.
             If images.Count <= 0 Then Return My.Resources.DesktopBackgroundBG
-            Dim useThis As New Random(CInt(Timer()))
+            Dim useThis As New Random(CInt(DateAndTime.Timer))
             filePath = images.Item(useThis.Next(0, images.Count))
         Else
             filePath = strFileName

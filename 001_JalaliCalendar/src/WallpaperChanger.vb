@@ -74,7 +74,7 @@ Public Class WallpaperChanger
                               "Control Panel\Desktop", True)
         If currentuserkey Is Nothing Then
             Try
-                My.Computer.Registry.CurrentUser.CreateSubKey("Control Panel\Desktop")
+                currentuserkey = My.Computer.Registry.CurrentUser.CreateSubKey("Control Panel\Desktop")
             Catch ex As Exception
                 Return ""
             End Try
@@ -91,7 +91,7 @@ Public Class WallpaperChanger
                               "Control Panel\Desktop", True)
         If currentuserkey Is Nothing Then
             Try
-                My.Computer.Registry.CurrentUser.CreateSubKey("Control Panel\Desktop")
+                currentuserkey = My.Computer.Registry.CurrentUser.CreateSubKey("Control Panel\Desktop")
             Catch ex As Exception
                 Return ""
             End Try
@@ -774,7 +774,7 @@ Public Class WallpaperChanger
     ''' since midnight.
     ''' </summary>
     Public Shared Sub RandomGenerator()
-        RNDnumber = New Random(CInt(Timer))
+        RNDnumber = New Random(CInt(DateAndTime.Timer))
     End Sub
     Private Structure WallpaperCategory
         Dim Name As String
