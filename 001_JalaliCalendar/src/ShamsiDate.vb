@@ -57,7 +57,7 @@ Module ShamsiDate
         Dim Year As Long = WhatDate.Year_
         Dim Weekday As Long = WhatDate.Weekday_
 
-        ' Month_Name picks the layout. Zero or less gives day/month/year, and values above 13 give
+        ' Month_Name picks the layout. Zero or less gives day/month/year, and values above 14 give
         ' month name and year. Numbers are not zero-padded, so the first day of 1400 gives
         ' "1/1/1400" with 0 and "1400/1/1" with 6.
         Select Case Month_Name
@@ -89,6 +89,8 @@ Module ShamsiDate
                 Return DaysMonth_Name(Day) & " " & Months_Name(Month)
             Case 13
                 Return Months_Name(Month) & " ماه " & Year
+            Case 14
+                Return Days_Name(Weekday) & separator & Day & separator & Months_Name(Month)
             Case Else
                 Return Months_Name(Month) & " " & Year
         End Select

@@ -352,6 +352,14 @@ Partial Public Class frmCalendar
     Private Sub lblGotoToday_MouseLeave(sender As System.Object, e As System.EventArgs) Handles lblGotoToday.MouseLeave
         lblGotoToday.Image = My.Resources.calbutton_today
     End Sub
+
+    Private Sub lblGotoDate_MouseEnter(sender As System.Object, e As System.EventArgs) Handles lblGotoDate.MouseEnter
+        lblGotoDate.Image = My.Resources.calbutton_gotodate_hover
+    End Sub
+
+    Private Sub lblGotoDate_MouseLeave(sender As System.Object, e As System.EventArgs) Handles lblGotoDate.MouseLeave
+        lblGotoDate.Image = My.Resources.calbutton_gotodate
+    End Sub
 #End Region
 
 #Region "Menu Strips"

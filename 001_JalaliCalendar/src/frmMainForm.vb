@@ -640,6 +640,8 @@ Public Class frmMainForm
         UnregisterHotKey(Me.Handle, 100)
         My.Settings.DesktopWallpaperNumChanged = WallpaperChanger.numChanged
         My.Settings.DeskCalShowWindow = blnDeskCalVisible
+        ' The hidden main form is not disposed when it closes, so the tray icon is released here.
+        TrayNotify.Dispose()
     End Sub
     Private Sub frmMain_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
 

@@ -346,7 +346,7 @@ Partial Class frmTaskManage
         '
         Me.cmbRepeatWeekday.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cmbRepeatWeekday.FormattingEnabled = True
-        Me.cmbRepeatWeekday.Items.AddRange(New Object() {"شنبه", "یکشنبه", "دوشنبه", "سه شنبه", "چهارشنبه", "پنج شنبه", "جمعه"})
+        Me.cmbRepeatWeekday.Items.AddRange(New Object() {"شنبه", "یکشنبه", "دوشنبه", "سه شنبه", "چهارشنبه", "پنج شنبه", "آدینه"})
         Me.cmbRepeatWeekday.Location = New System.Drawing.Point(184, 92)
         Me.cmbRepeatWeekday.Name = "cmbRepeatWeekday"
         Me.cmbRepeatWeekday.Size = New System.Drawing.Size(77, 21)
