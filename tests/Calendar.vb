@@ -1,0 +1,41 @@
+Imports System.IO
+Imports System.Reflection
+Imports JalaliCalendar
+Imports JalaliCalendar.My
+
+''' <summary>Part 001 as its start joins it: the hidden main form that owns the tray icon, started once.</summary>
+Friend Module Calendar
+
+    Public ReadOnly Data As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "_data")
+
+    Public Function Main() As frmMainForm
+        Dim f = MyProject.Forms.frmMainForm
+        If Not f.IsHandleCreated Then
+            If Directory.Exists(Data) Then Directory.Delete(Data, True)
+            MySettings.Default.City_Y = 35.6961
+            MySettings.Default.City_X = 51.4231
+            MySettings.Default.CityName = "تهران"
+            MySettings.Default.OughatTimeZoneIndex = 1
+            MySettings.Default.OughatTimeZone = 3.5
+            f.Show()
+        End If
+        Return f
+    End Function
+
+    Public Function Field(Of T)(owner As Object, name As String) As T
+        Return CType(owner.GetType().GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(owner), T)
+    End Function
+
+    Public Sub SetField(owner As Object, name As String, value As Object)
+        owner.GetType().GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(owner, value)
+    End Sub
+
+    ''' <summary>Raises a timer's Tick as the running program's message loop does.</summary>
+    Public Sub Tick(t As Timer)
+        GetType(Timer).GetMethod("OnTick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(t, {EventArgs.Empty})
+    End Sub
+
+    Public Sub Raise(c As Control, onEvent As String)
+        GetType(Control).GetMethod(onEvent, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+    End Sub
+End Module
