@@ -39,3 +39,13 @@ Friend Module Calendar
         GetType(Control).GetMethod(onEvent, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
     End Sub
 End Module
+
+Friend Module Mouse
+    Public Sub Click(c As Control, Optional button As MouseButtons = MouseButtons.Left, Optional x As Integer = 1, Optional y As Integer = 1)
+        GetType(Control).GetMethod("OnMouseClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {New MouseEventArgs(button, 1, x, y, 0)})
+    End Sub
+
+    Public Sub Send(c As Control, onEvent As String, Optional button As MouseButtons = MouseButtons.Left, Optional x As Integer = 1, Optional y As Integer = 1)
+        GetType(Control).GetMethod(onEvent, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {New MouseEventArgs(button, 1, x, y, 0)})
+    End Sub
+End Module

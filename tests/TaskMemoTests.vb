@@ -5,7 +5,7 @@ Imports JalaliCalendar.My
 
 Public Class TaskMemoTests
 
-    Private Shared Function NewWeeklyTask(title As String, weekday As Integer, hour As Integer) As String
+    Friend Shared Function NewWeeklyTask(title As String, weekday As Integer, hour As Integer) As String
         Dim f = MyProject.Forms.frmTaskManage
         f.Show()
         f.btnGotoNewTask.PerformClick()

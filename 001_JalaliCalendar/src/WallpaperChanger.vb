@@ -134,7 +134,7 @@ Public Class WallpaperChanger
         Call Functions.ReadMemoData(mReader, currentDate.Year_, currentDate.Month_)
 
         'print month name
-        Const MonthNameFormat As Short = 14
+        Const MonthNameFormat As Short = 15
         Dim str As String
         str = ShamsiDate.FormatHejri(currentDate, MonthNameFormat, "/")
         Dim monthnameFont As New System.Drawing.Font("Tahoma", MonthCalFontSize(), FontStyle.Bold)

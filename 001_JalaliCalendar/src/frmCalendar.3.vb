@@ -57,7 +57,7 @@ Partial Public Class frmCalendar
         currentlyShownInPanel = "Days"
         ' This loads the month's memo keys before the per-day lookup below.
         ReadMemoData(MemoData, TheDate.Year_, TheDate.Month_)
-        lblDateCaptionpanel.Text = ShamsiDate.FormatHejri(TheDate, 14, "/")
+        lblDateCaptionpanel.Text = ShamsiDate.FormatHejri(TheDate, 15, "/")
         lblWekkDayName7.ForeColor = My.Settings.HolidayColor
         ' The grid stays hidden while cells are moved and recoloured, and is shown again once
         ' at the end.
