@@ -280,8 +280,8 @@ Module Functions
             filePath = strFileName
         End If
         Try
-            ' Image.FromFile keeps the file open until the image is disposed.
-            Dim returnImage As Image = Image.FromFile(filePath)
+            ' The file is read whole, through the file system's own path handling, and not kept open.
+            Dim returnImage As Image = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(filePath)))
             Return returnImage
         Catch ex As Exception
             Return My.Resources.DesktopBackgroundBG
@@ -303,7 +303,7 @@ Module Functions
             filePath = strFileName
         End If
         Try
-            Dim returnImage As Image = Image.FromFile(filePath)
+            Dim returnImage As Image = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(filePath)))
             Return returnImage
         Catch ex As Exception
             Return My.Resources.CalpaperMonthcalBG01

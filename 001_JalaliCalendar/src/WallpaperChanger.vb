@@ -549,7 +549,7 @@ Public Class WallpaperChanger
         Try
             ' If the picture cannot be read, nothing is written. Callers still call
             ' ChangeWallpaper with the program file as it stands.
-            originalImage = System.Drawing.Image.FromFile(imagePath)
+            originalImage = System.Drawing.Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(imagePath)))
         Catch ex As Exception
             Exit Sub
         End Try
@@ -703,9 +703,9 @@ Public Class WallpaperChanger
                 ' The reset file is deleted before saving. The program file is overwritten in
                 ' place.
                 If My.Computer.FileSystem.FileExists(GetMeResetWallpaperPath()) Then My.Computer.FileSystem.DeleteFile(GetMeResetWallpaperPath())
-                imgBitMap.Save(GetMeResetWallpaperPath(), Imaging.ImageFormat.Bmp)
+                imgBitMap.Save(GetMeResetWallpaperPath().Replace("\"c, IO.Path.DirectorySeparatorChar), Imaging.ImageFormat.Bmp)
             Else
-                imgBitMap.Save(strProgramWallpaper, Imaging.ImageFormat.Bmp)
+                imgBitMap.Save(strProgramWallpaper.Replace("\"c, IO.Path.DirectorySeparatorChar), Imaging.ImageFormat.Bmp)
             End If
         Catch ex As Exception
 

@@ -120,9 +120,9 @@ Public Class frmAddCategoryWaiting
                 Dim strMainFolder As String = Functions.GetMeWallpaperImagesFolder
                 While cnt < files.Count And BG.CancellationPending = False
                     Dim strWallpaperName As String = My.Computer.FileSystem.GetName(files(cnt))
-                    ' This is lowercased, and the images folder prefix is removed.
-                    ' "D:\Wall\Sea\a.jpg" under "D:\Wall\" becomes "sea\a.jpg".
-                    Dim strRelativePath As String = files(cnt).ToLower.Replace(strMainFolder.ToLower, "")
+                    ' The images folder prefix is removed, keeping the name's case.
+                    ' "D:\Wall\Sea\a.jpg" under "D:\Wall\" becomes "Sea\a.jpg".
+                    Dim strRelativePath As String = files(cnt).Substring(strMainFolder.Length)
                     Dim strWallpaperPath As String = Functions.GetMeWallpaperCategoryFolder & "img-" & strName & "\" & strWallpaperName & ".jcl"
                     My.Computer.FileSystem.WriteAllText(strWallpaperPath, strRelativePath, False)
                     progressFiles = cnt + 1
