@@ -22,6 +22,14 @@ Friend Module Calendar
         Return f
     End Function
 
+    '''<summary>The record that the stand-ins in stubs/ keep (STUB_LOG), emptied.</summary>
+    Public Function NewStubLog() As String
+        Dim log = Path.Combine(Path.GetTempPath(), "jc-stub.log")
+        Environment.SetEnvironmentVariable("STUB_LOG", log)
+        File.WriteAllText(log, "")
+        Return log
+    End Function
+
     Public Function Field(Of T)(owner As Object, name As String) As T
         Return CType(owner.GetType().GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(owner), T)
     End Function

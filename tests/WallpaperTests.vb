@@ -5,12 +5,7 @@ Imports JalaliCalendar.My
 
 Public Class WallpaperTests
 
-    Private Shared ReadOnly StubLog As String = Path.Combine(Path.GetTempPath(), "jc-stub.log")
-
-    Public Sub New()
-        Environment.SetEnvironmentVariable("STUB_LOG", StubLog)
-        File.WriteAllText(StubLog, "")
-    End Sub
+    Private ReadOnly StubLog As String = Calendar.NewStubLog()
 
     Private Shared Function PictureIn(folder As String) As String
         Dim dir = Path.Combine(Calendar.Data, "Images", "Wallpaper Images", folder)
@@ -25,7 +20,7 @@ Public Class WallpaperTests
         Return file
     End Function
 
-    Private Shared Function WallpaperSet() As String()
+    Private Function WallpaperSet() As String()
         Return File.ReadAllLines(StubLog).Where(Function(l) l.StartsWith("user32 SystemParametersInfo 20 ")).Select(Function(l) l.Substring(31).Replace("\", "/")).ToArray()
     End Function
 
