@@ -12,6 +12,8 @@ Friend Module Calendar
         Dim f = MyProject.Forms.frmMainForm
         If Not f.IsHandleCreated Then
             If Directory.Exists(Data) Then Directory.Delete(Data, True)
+            ' Each run starts from the settings' defaults, whatever an earlier run saved.
+            MySettings.Default.Reset()
             MySettings.Default.City_Y = 35.6961
             MySettings.Default.City_X = 51.4231
             MySettings.Default.CityName = "تهران"

@@ -48,6 +48,11 @@ Public Class TaskMemoTests
         Dim today = ShamsiDate.To_Hejri(Date.Today)
         NewWeeklyTask("today", today.Weekday_, 21)
         NewWeeklyTask("tomorrow", (today.Weekday_ + 1) Mod 7, 22)
+        MySettings.Default.City_Y = 35.6961
+        MySettings.Default.City_X = 51.4231
+        MySettings.Default.OughatTimeZoneIndex = 1
+        MySettings.Default.OughatTimeZone = 3.5
+        MySettings.Default.OughatUseDayLightSaving = False
         MySettings.Default.ShowAzanZohrAlarm = True
         MySettings.Default.OughatShowDoaBeforAzanZohr = 5
         main.AddAlarm()

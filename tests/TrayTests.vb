@@ -3,9 +3,17 @@ Imports JalaliCalendar
 
 Public Class TrayTests
 
+    Private Shared Function Tray() As frmMainForm
+        Dim f = Calendar.Main()
+        JalaliCalendar.My.MySettings.Default.SysTrayShowGreg = False
+        JalaliCalendar.My.MySettings.Default.SysTrayShowHijri = False
+        f.AfterCloseOptions("NotifyIcon")
+        Return f
+    End Function
+
     <Fact>
     Public Sub TrayShowsTodayAndTheCopyItemsCopyTheirText()
-        Dim f = Calendar.Main()
+        Dim f = Tray()
         Dim today = ShamsiDate.To_Hejri(Date.Today)
         Assert.Equal(ShamsiDate.FormatHejri(today, 3, "/"), f.TrayNotify.Text)
         Assert.Equal(ShamsiDate.Days_Name(today.Weekday_) & "/" & today.Day_ & "/" & ShamsiDate.Months_Name(today.Month_), f.TrayStripMenuCopyDate15.Text)
@@ -18,7 +26,7 @@ Public Class TrayTests
 
     <Fact>
     Public Sub TheFirstTickAndADayChangePass()
-        Dim f = Calendar.Main()
+        Dim f = Tray()
         Calendar.Tick(f.TimerDate)
         Assert.False(Calendar.Field(Of Boolean)(f, "FirstShowDeskCal"))
         Calendar.SetField(f, "OldDate", Date.Today.AddDays(-1))
