@@ -112,7 +112,7 @@ Public Class HostTests
             File.Copy(f, target, True)
         Next
         Dim started = Sub(item As ToolStripMenuItem, name As String)
-                          item.PerformClick()
+                          If item IsNot Nothing Then item.PerformClick()
                           Dim ids As Integer() = {}
                           WaitFor(Function()
                                       ids = Running(name)
@@ -126,5 +126,12 @@ Public Class HostTests
         started(main.TrayStripMenuEventsEditor, "EditEvents.exe")
         started(main.TrayStripMenuDateConvertor, "DateConvertor.exe")
         started(main.ToolStripMenuScreenSaver, "ScreenSaver.scr")
+        Dim options = MyProject.Forms.frmOptions
+        options.Show()
+        For Each b In {options.btnScreenSaverRun, options.btnScreenSaverOptions}
+            GetType(frmOptions).GetMethod(b.Name & "_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(options, {b, EventArgs.Empty})
+            started(Nothing, "ScreenSaver.scr")
+        Next
+        options.Close()
     End Sub
 End Class

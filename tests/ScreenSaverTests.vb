@@ -74,6 +74,23 @@ Public Class ScreenSaverTests
     End Sub
 
     <Fact>
+    Public Sub OnlyARealPointerMoveClosesTheSaver()
+        Saver.My.Settings.NOfDays = 11
+        RunMain(Of Saver.frmMain)("/s",
+            Sub(f)
+                ' The window moving or growing under a still pointer raises MouseMove with other
+                ' client coordinates.
+                Mouse.Send(f, "OnMouseMove", MouseButtons.None, 10, 10)
+                Mouse.Send(f.picBox, "OnMouseMove", MouseButtons.None, 300, 250)
+                Assert.True(f.Visible)
+                Cursor.Position = Cursor.Position + New Size(60, 40)
+                Application.DoEvents()
+                Mouse.Send(f.picBox, "OnMouseMove", MouseButtons.None, 360, 290)
+                Assert.False(f.Visible)
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub HolidayEventColoursTodayInTheHolidayColour()
         Dim events = Path.Combine(bin, "Events")
         Directory.CreateDirectory(events)
