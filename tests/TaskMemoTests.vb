@@ -43,6 +43,45 @@ Public Class TaskMemoTests
     End Sub
 
     <Fact>
+    Public Sub ATaskIsEditedGivenAnIconRecategorisedAndDeleted()
+        Calendar.Main()
+        Dim key = NewWeeklyTask("draft", 3, 7)
+        Dim f = MyProject.Forms.frmTaskManage
+        f.Show()
+        f.livTask.Items(key).Selected = True
+        f.btnEditTask.PerformClick()
+        Assert.Equal("draft", f.txtTaskTitle.Text)
+        f.txtTaskTitle.Text = "final"
+        Calendar.Raise(f.lblTaskIcon, "OnClick")
+        Dim icon = f.flowPanleTaskIcons.Controls.Cast(Of PictureBox)().Last()
+        Calendar.Raise(icon, "OnClick")
+        f.cmdSaveNewTask.PerformClick()
+        Dim t = CType(Functions.taskData(key), Functions.TaskRecord)
+        Assert.Equal("final", t.Title)
+        Assert.Equal(icon.Tag, t.Periority)
+
+        f.btnGotoCategoryManager.PerformClick()
+        f.lstCatList.SelectedItem = "کار"
+        Calendar.Raise(f.lstCatList, "OnClick")
+        f.txtCatName.Text = "شغل"
+        f.btnCatAdd.PerformClick()
+        Assert.Equal("شغل", CType(Functions.taskData(key), Functions.TaskRecord).Category)
+        f.lstCatList.SelectedItem = "شغل"
+        f.btnCatDelete.PerformClick()
+        Assert.Equal("", CType(Functions.taskData(key), Functions.TaskRecord).Category)
+        f.btnBackFromCategoryManager.PerformClick()
+
+        f.livTask.SelectedItems.Clear()
+        f.livTask.Items(key).Selected = True
+        Using d As New Dialogs(DialogResult.Yes)
+            f.btnDeleteTask.PerformClick()
+        End Using
+        f.Close()
+        Assert.False(Functions.taskData.Contains(key))
+        Assert.False(File.Exists(Path.Combine(Calendar.Data, "Task", key & ".jcl")))
+    End Sub
+
+    <Fact>
     Public Sub AlarmsComeFromTodaysTasksAndThePrayerSettings()
         Dim main = Calendar.Main()
         Dim today = ShamsiDate.To_Hejri(Date.Today)
