@@ -52,7 +52,12 @@ Public Class DateConvertorTests
         f.btnDeleteSelected.PerformClick()
         Assert.Equal({"چهارشنبه 1403/1/1 2024/3/20 1445/9/11"}, Rows())
 
-        Assert.Equal("چهارشنبه  1403/1/1  2024/3/20  1445/9/11" & vbCrLf, ConvertFunctions.SaveAsText())
+        Dim saved = IO.Path.Combine(IO.Path.GetTempPath(), "jc-dates.txt")
+        If IO.File.Exists(saved) Then IO.File.Delete(saved)
+        Using d As New Dialogs(DialogResult.OK, saved)
+            f.btnSaveList.PerformClick()
+        End Using
+        Assert.Equal("چهارشنبه  1403/1/1  2024/3/20  1445/9/11" & vbCrLf, IO.File.ReadAllText(saved))
         Assert.Equal("چهارشنبه" & vbTab & "1403/1/1" & vbTab & "2024/3/20" & vbTab & "1445/9/11" & vbCrLf, ConvertFunctions.SaveAsTabDelimitedText())
         Dim html = ConvertFunctions.SaveAsHTML()
         Assert.Contains("<tr><th>روز هفته</th><th>خورشیدی</th><th>میلادی</th><th>قمری</th></tr>", html)

@@ -9,10 +9,13 @@ Friend Class Dialogs
 
     Public ReadOnly Texts As New List(Of String)
     Private ReadOnly answer As DialogResult
+    Private ReadOnly choice As String
     Private WithEvents tmr As New Timer With {.Interval = 30}
 
-    Public Sub New(Optional answer As DialogResult = DialogResult.OK)
+    ''' <param name="choice">the folder or file that a folder or file dialog is answered with</param>
+    Public Sub New(Optional answer As DialogResult = DialogResult.OK, Optional choice As String = Nothing)
         Me.answer = answer
+        Me.choice = choice
         tmr.Start()
     End Sub
 
@@ -21,6 +24,16 @@ Friend Class Dialogs
             If f.GetType().Name = "MessageBoxForm" Then
                 Texts.Add(CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)))
                 f.DialogResult = answer
+            ElseIf f.GetType().Name = "DialogForm" Then
+                Dim owner = f.GetType().GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)
+                If TypeOf owner Is FileDialog Then
+                    ' Typed into the file name box and opened, as a user does.
+                    CType(GetType(FileDialog).GetField("fileNameComboBox", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(owner), ComboBox).Text = choice
+                    CType(GetType(FileDialog).GetField("openSaveButton", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(owner), Button).PerformClick()
+                Else
+                    owner.GetType().GetField("selectedPath", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(owner, choice)
+                    f.DialogResult = DialogResult.OK
+                End If
             End If
         Next
     End Sub

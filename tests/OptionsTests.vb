@@ -76,6 +76,42 @@ Public Class OptionsTests
     End Sub
 
     <Fact>
+    Public Sub BackupIsSavedAndLoadedBack()
+        Calendar.Main()
+        Dim memo = Path.Combine(Calendar.Data, "Memo", "1400-1-1.jcl")
+        Directory.CreateDirectory(Path.GetDirectoryName(memo))
+        File.WriteAllText(memo, "kept")
+        Dim target = Path.Combine(Path.GetTempPath(), "jc-backup")
+        If Directory.Exists(target) Then Directory.Delete(target, True)
+        Directory.CreateDirectory(target)
+        Dim f = MyProject.Forms.frmOptions
+        f.Show()
+        ShowPageOf(f, f.btnShowSaveBackup)
+        For Each c In {f.chkSaveBackupEvent, f.chkSaveBackupMemo, f.chkSaveBackupTask, f.chkSaveBackupCities}
+            c.Checked = True
+        Next
+        Using d As New Dialogs(DialogResult.OK, target)
+            f.btnShowSaveBackup.PerformClick()
+            Assert.Equal({"اطلاعات پشتیبان ذخیره شد."}, d.Texts)
+        End Using
+        Dim saved = Directory.GetFiles(target, "BackupData.jcb", SearchOption.AllDirectories).Single()
+        Assert.Equal("EventsBackup/MemoBackup/TaskBackup/CitiesBackup/", File.ReadAllText(saved))
+
+        File.Delete(memo)
+        ShowPageOf(f, f.btnLoadBackup)
+        Using d As New Dialogs(DialogResult.OK, saved)
+            f.btnLoadBackup.PerformClick()
+        End Using
+        Assert.True(f.chkLoadBackupMemo.Checked)
+        Using d As New Dialogs(DialogResult.Yes)
+            f.btnOkLoadBackUp.PerformClick()
+            Assert.Contains("اطلاعات پشتیبان بارگذاری شد.", d.Texts)
+        End Using
+        Assert.Equal("kept", File.ReadAllText(memo))
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub ScreenSaverIsInstalledFromTheDataFolder()
         Calendar.Tick(Calendar.Main().TimerDate)
         Dim f = MyProject.Forms.frmOptions
