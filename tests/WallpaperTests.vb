@@ -74,6 +74,15 @@ Public Class WallpaperTests
             Assert.True(band > 0)
         End Using
         f.Close()
+
+        ' The timer changes it when the manager's interval has passed.
+        MySettings.Default.DesktopWallpaperChangeIntervalMode = DateInterval.Minute
+        MySettings.Default.DesktopWallpaperLastChange = Date.Now.AddMinutes(-10)
+        Calendar.Tick(main.TimerDate)
+        Assert.Equal(4, WallpaperSet().Length)
+        MySettings.Default.DesktopWallpaperLastChange = Date.Now.AddMinutes(-20)
+        Calendar.Tick(main.TimerDate)
+        Assert.Equal(5, WallpaperSet().Length)
         MySettings.Default.DesktopWallpaperAutoChange = False
         MySettings.Default.CalPaperPrint = False
     End Sub
