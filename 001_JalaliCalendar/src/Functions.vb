@@ -263,6 +263,13 @@ Module Functions
         End Try
     End Function
 
+    ''' <summary>
+    ''' The file is read whole, through the file system's own path handling, and not kept open.
+    ''' </summary>
+    Public Function ReadImageFile(filePath As String) As Image
+        Return Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(filePath)))
+    End Function
+
     Public Function GetMeCalPaperBG(strFileName As String) As Image
         Dim folderPath As String = GetMeCalPaperBGFolder()
         Dim filePath As String
@@ -280,8 +287,7 @@ Module Functions
             filePath = strFileName
         End If
         Try
-            ' The file is read whole, through the file system's own path handling, and not kept open.
-            Dim returnImage As Image = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(filePath)))
+            Dim returnImage As Image = ReadImageFile(filePath)
             Return returnImage
         Catch ex As Exception
             Return My.Resources.DesktopBackgroundBG
@@ -303,7 +309,7 @@ Module Functions
             filePath = strFileName
         End If
         Try
-            Dim returnImage As Image = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(filePath)))
+            Dim returnImage As Image = ReadImageFile(filePath)
             Return returnImage
         Catch ex As Exception
             Return My.Resources.CalpaperMonthcalBG01

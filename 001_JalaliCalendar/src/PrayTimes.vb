@@ -56,7 +56,7 @@ Public Class PrayTimes
         Return t.Select(Function(x) FormatTime(x)).ToArray()
     End Function
 
-    ''' <summary>The nine times in hours, from first guesses refined once.</summary>
+    ''' <summary>The nine times in hours, each found at the sun's position of a first guess of its hour.</summary>
     Private Function ComputeTimes() As Double()
         Dim p() As Double = {5, 6, 12, 13, 18, 18, 18, 0, 5}
         For i As Integer = 0 To p.Length - 1

@@ -549,7 +549,7 @@ Public Class WallpaperChanger
         Try
             ' If the picture cannot be read, nothing is written. Callers still call
             ' ChangeWallpaper with the program file as it stands.
-            originalImage = System.Drawing.Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(imagePath)))
+            originalImage = ReadImageFile(imagePath)
         Catch ex As Exception
             Exit Sub
         End Try

@@ -274,7 +274,7 @@ Public Class frmWallpaperManager
         Try
             ' The image is copied into a new Bitmap and the loaded one is disposed, so the preview
             ' does not keep the file open. An image that cannot be read leaves the preview blank.
-            img = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(FicName)))
+            img = ReadImageFile(FicName)
 
             Dim imgHeight As Integer = img.Height
             Dim imgWidth As Integer = img.Width

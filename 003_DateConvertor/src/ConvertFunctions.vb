@@ -82,22 +82,22 @@ Module ConvertFunctions
             Dim parts() As String = strDate.Split("/"c)
             Dim y, m, d As Integer
             If parts.Length <> 3 OrElse Not (Integer.TryParse(parts(0), y) And Integer.TryParse(parts(1), m) And Integer.TryParse(parts(2), d)) Then
-                frmMain.txtResult.AppendText(strDate & ": تاریخ نامعتبر است." & vbNewLine)
+                Report(strDate, "تاریخ نامعتبر است.")
                 Continue For
             End If
             If y < mins(calType) Or y > maxs(calType) Then
-                frmMain.txtResult.AppendText(strDate & ": خارج از محدوده تاریخهای قابل استفاده است." & vbNewLine)
+                Report(strDate, "خارج از محدوده تاریخهای قابل استفاده است.")
                 Continue For
             End If
             Dim theDate As Date
             Try
                 theDate = cals(calType).ToDateTime(y, m, d, 0, 0, 0, 0)
             Catch ex As ArgumentOutOfRangeException
-                frmMain.txtResult.AppendText(strDate & ": تاریخ نامعتبر است." & vbNewLine)
+                Report(strDate, "تاریخ نامعتبر است.")
                 Continue For
             End Try
             If theDate < minGregDateSuport Or theDate > maxGregDateSuport Then
-                frmMain.txtResult.AppendText(strDate & ": خارج از محدوده تاریخهای قابل استفاده است." & vbNewLine)
+                Report(strDate, "خارج از محدوده تاریخهای قابل استفاده است.")
                 Continue For
             End If
             Dim itm As ListViewItem = frmMain.livDates.Items.Add(WeekDayName(theDate.DayOfWeek))
@@ -105,6 +105,11 @@ Module ConvertFunctions
             itm.SubItems.Add(RecordText(GregCalendar, theDate))
             itm.SubItems.Add(RecordText(HijriCalendar, theDate))
         Next
+    End Sub
+
+    ''' <summary>Writes one line of the conversion reports for a date that was not converted.</summary>
+    Private Sub Report(ByVal strDate As String, ByVal message As String)
+        frmMain.txtResult.AppendText(strDate & ": " & message & vbNewLine)
     End Sub
 
     Private Function ListRows(ByVal separator As String) As String
