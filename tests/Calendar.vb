@@ -11,7 +11,10 @@ Friend Module Calendar
     Public Function Main() As frmMainForm
         Dim f = MyProject.Forms.frmMainForm
         If Not f.IsHandleCreated Then
-            If Directory.Exists(Data) Then Directory.Delete(Data, True)
+            ' The data folder is emptied but for the sounds that the build ships there.
+            For Each entry In If(Directory.Exists(Data), Directory.GetFileSystemEntries(Data), {}).Where(Function(p) Path.GetFileName(p) <> "Sounds")
+                If Directory.Exists(entry) Then Directory.Delete(entry, True) Else File.Delete(entry)
+            Next
             ' Each run starts from the settings' defaults, whatever an earlier run saved.
             MySettings.Default.Reset()
             MySettings.Default.City_Y = 35.6961

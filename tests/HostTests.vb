@@ -22,22 +22,25 @@ Public Class HostTests
     End Sub
 
     <Fact>
-    Public Sub AlarmPlaysItsSoundOpensAttachmentsAndCountsDownToShutdown()
+    Public Sub AlarmsPlayTheShippedSoundsOpenAttachmentsAndCountDownToShutdown()
         Dim main = Calendar.Main()
-        Directory.CreateDirectory(Path.Combine(Calendar.Data, "Sounds"))
-        File.WriteAllText(Path.Combine(Calendar.Data, "Sounds", "alarm.mp3"), "")
-        MySettings.Default.SoundAlarm = "alarm.mp3"
-        Dim alarm As New Functions.AlarmRecord With {.Type = "Alarm", .Title = "meeting", .Details = "", .Time = Date.Now,
-            .Attachment = ">sys: shutdown", .Key = "k"}
-        Dim list = Calendar.Field(Of Collection)(main, "AlarmList")
-        list.Clear()
-        list.Add(alarm)
-        GetType(frmMainForm).GetMethod("AddToNowAlarmList", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(main, {1})
-        GetType(frmMainForm).GetMethod("ShowAlarm", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(main, Nothing)
+        Dim ring = Function(type As String, attachment As String) As frmAlarm
+                       Dim list = Calendar.Field(Of Collection)(main, "AlarmList")
+                       list.Clear()
+                       list.Add(New Functions.AlarmRecord With {.Type = type, .Title = "meeting", .Details = "", .Time = Date.Now, .Attachment = attachment, .Key = "k"})
+                       GetType(frmMainForm).GetMethod("AddToNowAlarmList", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(main, {1})
+                       GetType(frmMainForm).GetMethod("ShowAlarm", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(main, Nothing)
+                       Return MyProject.Forms.frmAlarm
+                   End Function
+        Dim sounds = Path.Combine(Calendar.Data, "Sounds").Replace("/", "\") & "\"
+        Dim f = ring("AzanZohr", "")
+        Assert.Contains("winmm mciSendString open """ & sounds & "azan.mp3""", Recorded().Replace("/", "\"))
+        f.Close()
+        ShamsiDate.nowAlarmList.Clear()
 
-        Dim f = MyProject.Forms.frmAlarm
+        f = ring("Alarm", ">sys: shutdown")
         Assert.Equal("meeting", f.lblAlarmTitle.Text)
-        Assert.Contains("winmm mciSendString open """ & Path.Combine(Calendar.Data, "Sounds").Replace("/", "\"), Recorded().Replace("/", "\"))
+        Assert.Contains("winmm mciSendString open """ & sounds & "alarm.mp3""", Recorded().Replace("/", "\"))
         Assert.Contains("winmm mciSendString play thesong", Recorded())
         Assert.True(f.TimerSYS.Enabled)
         For i = 1 To 30
@@ -101,6 +104,18 @@ Public Class HostTests
                                                                                                                                              End Function).Select(Function(p) CInt(p)).ToArray()
     End Function
 
+    ''' <summary>The top-level windows that the X server shows (xwininfo, of x11-utils).</summary>
+    Private Shared Function ShownWindows() As String()
+        Dim xwininfo = Function(args As String) As String
+                           Using p = Process.Start(New ProcessStartInfo("xwininfo", args) With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True})
+                               Return p.StandardOutput.ReadToEnd()
+                           End Using
+                       End Function
+        Return Text.RegularExpressions.Regex.Matches(xwininfo("-root -children"), "^\s+(0x[0-9a-f]+)", Text.RegularExpressions.RegexOptions.Multiline).
+            Cast(Of Text.RegularExpressions.Match)().Select(Function(m) m.Groups(1).Value).
+            Where(Function(w) xwininfo("-id " & w).Contains("IsViewable")).ToArray()
+    End Function
+
     <Fact>
     Public Sub ToolsAndTheScreenSaverStartTheOtherPartsFromTheDataFolder()
         Dim main = Calendar.Main()
@@ -111,26 +126,31 @@ Public Class HostTests
             Directory.CreateDirectory(Path.GetDirectoryName(target))
             File.Copy(f, target, True)
         Next
-        Dim started = Sub(item As ToolStripMenuItem, name As String)
-                          If item IsNot Nothing Then item.PerformClick()
+        Dim started = Sub(start As Action, name As String)
+                          Dim before = ShownWindows()
+                          start()
                           Dim ids As Integer() = {}
+                          Dim windows As String() = {}
                           WaitFor(Function()
                                       ids = Running(name)
-                                      Return ids.Length > 0
+                                      windows = ShownWindows().Except(before).ToArray()
+                                      Return ids.Length > 0 AndAlso windows.Length > 0
                                   End Function)
-                          Assert.NotEmpty(ids)
+                          Assert.NotEmpty(windows)
+                          ' A program that dies once its window is up has not started either.
+                          Threading.Thread.Sleep(1000)
+                          Assert.Equal(ids, Running(name))
                           For Each id In ids
                               Process.GetProcessById(id).Kill()
                           Next
                       End Sub
-        started(main.TrayStripMenuEventsEditor, "EditEvents.exe")
-        started(main.TrayStripMenuDateConvertor, "DateConvertor.exe")
-        started(main.ToolStripMenuScreenSaver, "ScreenSaver.scr")
+        started(AddressOf main.TrayStripMenuEventsEditor.PerformClick, "EditEvents.exe")
+        started(AddressOf main.TrayStripMenuDateConvertor.PerformClick, "DateConvertor.exe")
+        started(AddressOf main.ToolStripMenuScreenSaver.PerformClick, "ScreenSaver.scr")
         Dim options = MyProject.Forms.frmOptions
         options.Show()
         For Each b In {options.btnScreenSaverRun, options.btnScreenSaverOptions}
-            GetType(frmOptions).GetMethod(b.Name & "_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(options, {b, EventArgs.Empty})
-            started(Nothing, "ScreenSaver.scr")
+            started(Sub() GetType(frmOptions).GetMethod(b.Name & "_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(options, {b, EventArgs.Empty}), "ScreenSaver.scr")
         Next
         options.Close()
     End Sub

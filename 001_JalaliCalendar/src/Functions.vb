@@ -216,7 +216,7 @@ Module Functions
     Public Function GetMeScreenSaverPath() As String
         Dim path As String = GetMePortableDataFolder()
         path += "JalaliCalendar ScreenSaver.scr"
-        Return path
+        Return path.Replace("\"c, IO.Path.DirectorySeparatorChar)
     End Function
 
     Public Function GetMeAdjustHijriFolder() As String
@@ -235,13 +235,13 @@ Module Functions
     Public Function GetMeDateConvertorPath() As String
         Dim path As String = GetMePortableDataFolder()
         path += "DateConvertor\DateConvertor.exe"
-        Return path
+        Return path.Replace("\"c, IO.Path.DirectorySeparatorChar)
     End Function
 
     Public Function GetMeEventsEditorPath() As String
         Dim path As String = GetMePortableDataFolder()
         path += "EditEvents.exe"
-        Return path
+        Return path.Replace("\"c, IO.Path.DirectorySeparatorChar)
     End Function
 
     Public Function GetRegistrationKey() As String
