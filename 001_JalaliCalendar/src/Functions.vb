@@ -354,8 +354,7 @@ Module Functions
                     ' fields joined by commas, and it also names the file holding the event text.
                     evRecord.strKey = currentRecord(0) + "," + currentRecord(1) + "," + currentRecord(2)
                     ' The text fields are converted to Boolean implicitly. A value that does not
-                    ' convert throws InvalidCastException, which is not caught here and ends the
-                    ' load, as do missing fields or a missing text file.
+                    ' convert, missing fields or a missing text file skip the line.
                     evRecord.Isholiday = currentRecord(3)
                     evRecord.NotShow = currentRecord(4)
                     evRecord.EventText = My.Computer.FileSystem.ReadAllText(evFolder + evRecord.strKey + ".jcl")
@@ -367,6 +366,9 @@ Module Functions
                     EventsData.Add(evRecord, evRecord.strKey)
                 Catch ex As _
                     Microsoft.VisualBasic.FileIO.MalformedLineException
+                Catch ex As IndexOutOfRangeException
+                Catch ex As InvalidCastException
+                Catch ex As System.IO.FileNotFoundException
                 End Try
             End While
 
@@ -494,6 +496,7 @@ Module Functions
         Try
             MyReader.TextFieldType = FileIO.FieldType.Delimited
             MyReader.SetDelimiters("|")
+            MyReader.HasFieldsEnclosedInQuotes = False
             Dim currentRecord As String()
             ' TaskRecord is a structure, so each Add stores a copy and reusing task across lines
             ' does not alter entries already added.
@@ -936,7 +939,7 @@ Module Functions
                         result.MonthLenght = DateAndTime.DateDiff(DateInterval.Day, startPersian, endPersian)
                         Targetfound = True
                         Exit For
-                    ElseIf baseDate = DateAndTime.DateDiff(DateInterval.Day, endPersian, theDate) Then
+                    ElseIf i = str.GetLength(0) - 2 AndAlso DateAndTime.DateDiff(DateInterval.Day, endPersian, theDate) = 0 Then
                         HijriMonth = Split(endHijri(0), "/")
                         result.Year = CInt(HijriMonth(0))
                         result.Month = CInt(HijriMonth(1))
@@ -944,7 +947,7 @@ Module Functions
                         result.MonthLenght = DateAndTime.DateDiff(DateInterval.Day, startPersian, endPersian)
                         Targetfound = True
                         Exit For
-                    ElseIf baseDate < DateAndTime.DateDiff(DateInterval.Day, startPersian, endPersian) Then
+                    ElseIf baseDate > 0 And baseDate < DateAndTime.DateDiff(DateInterval.Day, startPersian, endPersian) Then
                         HijriMonth = Split(startHijri(0), "/")
                         result.Year = CInt(HijriMonth(0))
                         result.Month = CInt(HijriMonth(1))
