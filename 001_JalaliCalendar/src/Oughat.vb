@@ -26,6 +26,7 @@ Friend Module Oughat
             Dim b As Coordinate
             Dim x, y, h, Z As Double
 
+            Try
             b = sun(m, d, 4, lg)
             t1 = b.XX
             Z = b.YY
@@ -41,6 +42,9 @@ Friend Module Oughat
             h = loc2hor(108, Z, lat)
             H1 = rRound(t1 - h, 24)
             AzanSOb = hms(H1, m, 1)
+            Catch
+                AzanSOb = "00:00"
+            End Try
 
 
             b = sun(m, d, 6, lg)
@@ -253,11 +257,11 @@ Friend Module Oughat
     End Function
 
     Private Function ASin(ByVal X As Double) As Double
-        ' The 1.01 keeps the square root nonzero when |X| = 1.
-        Return Math.Atan(X / Math.Sqrt(-X * X + 1.01))
+        ' When |X| = 1 the division gives an infinity, whose arctangent is a right angle.
+        Return Math.Atan(X / Math.Sqrt(-X * X + 1))
     End Function
     Private Function ACos(ByVal X As Double) As Double
-        Return Math.Atan(-X / Math.Sqrt(-X * X + 1.01)) + 2 * Math.Atan(1)
+        Return Math.Atan(-X / Math.Sqrt(-X * X + 1)) + 2 * Math.Atan(1)
     End Function
     Private Function ATan2(ByVal X As Double, ByVal Y As Double) As Double
         On Error Resume Next
