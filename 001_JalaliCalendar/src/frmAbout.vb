@@ -83,17 +83,21 @@ Public NotInheritable Class frmAbout
             Dim ReceiveStream As System.IO.Stream
             theRequest = System.Net.WebRequest.Create(VerInfoURL) 'Make The Request
             theResponse = theRequest.GetResponse()    'Get The Response
-            ReceiveStream = theResponse.GetResponseStream() 'Set The Stream
-            theReader = New System.IO.StreamReader(ReceiveStream) 'Set The Reader
-            Dim strVerInfo As String = ""
-            strVerInfo = theReader.ReadToEnd()
-            ' e.Result carries only the error marker, so the downloaded text is handed over
-            ' through this field.
-            Me.strUpdateData = strVerInfo
-            theReader.Close()
-            ReceiveStream.Close()
+            Try
+                ReceiveStream = theResponse.GetResponseStream() 'Set The Stream
+                theReader = New System.IO.StreamReader(ReceiveStream) 'Set The Reader
+                Dim strVerInfo As String = ""
+                strVerInfo = theReader.ReadToEnd()
+                ' e.Result carries only the error marker, so the downloaded text is handed over
+                ' through this field.
+                Me.strUpdateData = strVerInfo
+                theReader.Close()
+                ReceiveStream.Close()
+            Finally
+                theResponse.Close()
+            End Try
         Catch ex As Exception
-            ProgressBar1.Visible = False
+            Me.BeginInvoke(Sub() ProgressBar1.Visible = False)
             MsgBox("ارتباط با سرور برقرار نشد!", MsgBoxStyle.Critical + MsgBoxStyle.MsgBoxRtlReading, "به روز رسانی")
             e.Result = "Error"
         End Try
@@ -133,7 +137,7 @@ Public NotInheritable Class frmAbout
                         End If
                         If IsNewVersion Then
                             txtUpdateDescription.Text = "شما از نگارش " & CurVersion.Substring(4, CurVersion.Length - 4) & " استفاده می کنید. نگارش جدید برنامه " & PacketVersion.Substring(4, PacketVersion.Length - 4) & " آماده دانلود است." & Chr(13) & Chr(10) & "برای دانلود روی «دانلود نگارش جدید» کلیک کنید." & Chr(13) & Chr(10) & Chr(13) & Chr(10)
-                            PacketDownloadLink = arr(1).Trim
+                            If arr.Length > 1 Then PacketDownloadLink = arr(1).Trim Else PacketDownloadLink = ""
                             If PacketDownloadLink.Length > 13 Then
                                 If PacketDownloadLink.Substring(0, 13) = "downloadlink=" Then
                                     btnGotoDownloadPage.Tag = Strings.Right(PacketDownloadLink, PacketDownloadLink.Length - 13).Trim
