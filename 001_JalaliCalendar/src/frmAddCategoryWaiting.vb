@@ -11,7 +11,6 @@ Public Class frmAddCategoryWaiting
     Private progressFiles As Integer
     Private FolderNameInProgress As String
     Private FileNameInProgress As String
-    Private inProgress As String
 
     Private Sub BG_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BG.DoWork
         livTemp = New ListView
@@ -23,8 +22,7 @@ Public Class frmAddCategoryWaiting
         Dim i As Integer
         i = 0
         FolderNameInProgress = My.Computer.FileSystem.GetName(strRootDirectory)
-        inProgress = "Folder"
-        BG.ReportProgress(i)
+        BG.ReportProgress(i, "Folder")
         AddFolderToCategory(strRootDirectory)
         Dim count As Integer = 0
         While count < Folders.Count And BG.CancellationPending = False
@@ -37,9 +35,8 @@ Public Class frmAddCategoryWaiting
                 ' 4, the first subfolder reports (0+1)/4*100 = 25.
                 i = (count + 1) / totalFolder * 100
             End If
-            inProgress = "Folder"
             FolderNameInProgress = My.Computer.FileSystem.GetName(Folders(count))
-            BG.ReportProgress(i)
+            BG.ReportProgress(i, "Folder")
             AddFolderToCategory(Folders(count))
             count += 1
         End While
@@ -48,7 +45,7 @@ Public Class frmAddCategoryWaiting
     Private Sub BG_WorkProgressChanged(ByVal sender As Object, ByVal e As System.ComponentModel.ProgressChangedEventArgs) Handles BG.ProgressChanged
 
 
-        If inProgress = "Folder" Then
+        If CStr(e.UserState) = "Folder" Then
             lblFolderProgress.Text = progressFolder.ToString & " از " & totalFolder.ToString & " ؛ " & FolderNameInProgress
             ' ProgressBar.Value throws outside its 0 to 100 range, so other values are shown as
             ' 100.
@@ -57,7 +54,7 @@ Public Class frmAddCategoryWaiting
             Else
                 progressTotal.Value = 100
             End If
-        ElseIf inProgress = "File" Then
+        ElseIf CStr(e.UserState) = "File" Then
             lblFileProgress.Text = progressFiles.ToString & " از " & totalFiles.ToString & " ؛ " & FileNameInProgress
             If e.ProgressPercentage >= 0 And e.ProgressPercentage <= 100 Then
                 progressDetails.Value = e.ProgressPercentage
@@ -111,7 +108,7 @@ Public Class frmAddCategoryWaiting
         ' category.
         If Not My.Computer.FileSystem.DirectoryExists(strWallpaperCatFilesFolder) Then
             ' An exception ends only this folder, and the scan moves on. An item added before the
-            ' failure stays in the list.
+            ' failure is removed from the list.
             Try
                 My.Computer.FileSystem.CreateDirectory(strWallpaperCatFilesFolder)
                 livTemp.Items.Add(strName, strName, "")
@@ -126,18 +123,18 @@ Public Class frmAddCategoryWaiting
                     Dim strWallpaperPath As String = Functions.GetMeWallpaperCategoryFolder & "img-" & strName & "\" & strWallpaperName & ".jcl"
                     My.Computer.FileSystem.WriteAllText(strWallpaperPath, strRelativePath, False)
                     progressFiles = cnt + 1
-                    inProgress = "File"
                     FileNameInProgress = strWallpaperName
                     ' For file 3 of 4 this reports 75.
                     Dim prg As Integer = IIf(totalFiles = 0, 100, (progressFiles / totalFiles) * 100)
-                    BG.ReportProgress(prg)
+                    BG.ReportProgress(prg, "File")
                     cnt += 1
                 End While
                 ' This is the number of files written. It is lower than the total when the scan
                 ' was cancelled.
                 livTemp.Items(strName).SubItems.Add(cnt)
             Catch ex As Exception
-
+                If livTemp.Items.ContainsKey(strName) Then livTemp.Items.RemoveByKey(strName)
+                MessageBox.Show(ex.Message)
             End Try
         End If
 
