@@ -372,9 +372,10 @@ Public Class frmAlarm
             ' list.
             Me.Close()
         Else
-            ' NextAlarm wraps to 1 whenever CurrentAlarm is not below the new Count, which covers
-            ' deleting the last entry. For example, deleting entry 3 of 3 leaves Count 2 and shows
-            ' entry 1.
+            ' Stepping back one lets NextAlarm show the entry that moved into the deleted slot. It
+            ' wraps to 1 when the last entry was deleted: deleting entry 3 of 3 leaves Count 2 and
+            ' shows entry 1.
+            CurrentAlarm -= 1
             NextAlarm()
         End If
     End Sub
