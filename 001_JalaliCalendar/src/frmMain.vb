@@ -896,6 +896,7 @@ Public Class frmMain
             End If
         Else
             Me.Visible = False
+            blnTaskPanelShown = False
         End If
 
         ' The height is the sum of the three stacked panels, and panelBody grows and shrinks with
