@@ -46,7 +46,7 @@ Public Class frmMainForm
         Select Case Mode
             Case "Date"
                 AddAlarm()
-                MakeDesktopCal()
+                MakeDesktopCalVisible()
                 MakeNotifyIcon()
                 MakeWallpaperCal()
             Case "NotifyIcon"
@@ -960,7 +960,11 @@ Public Class frmMainForm
     End Sub
     Private Sub ToolStripMenuScreenSaver_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuScreenSaver.Click
         Dim MePath As String = Functions.GetMeScreenSaverPath()
-        Process.Start(MePath, "/s")
+        If My.Computer.FileSystem.FileExists(MePath) Then
+            Process.Start(MePath, "/s")
+        Else
+            MsgBox("محافظ صفحه نمایش وجود ندارد.", MsgBoxStyle.MsgBoxRight + MsgBoxStyle.MsgBoxRtlReading)
+        End If
     End Sub
 #End Region
 
