@@ -125,7 +125,7 @@ Partial Public Class frmOptions
         intDoaBeforeAzan(4) = My.Settings.OughatShowDoaBeforAzanIsha
 
         ' Stored as one line per prayer, in the same order as above.
-        Dim sInput() As String = My.Settings.OughatStrDoaSound.Split(vbNewLine)
+        Dim sInput() As String = My.Settings.OughatStrDoaSound.Split(New String() {vbNewLine}, StringSplitOptions.None)
         ' With fewer than five lines, all defaults in strSoundDoa are left as they are. A blank
         ' line keeps the default for that prayer only.
         If sInput.Length >= 5 Then
@@ -135,7 +135,7 @@ Partial Public Class frmOptions
             Next
         End If
 
-        sInput = My.Settings.OughatStrAzanSound.Split(vbNewLine)
+        sInput = My.Settings.OughatStrAzanSound.Split(New String() {vbNewLine}, StringSplitOptions.None)
         ' This uses the same rule as the supplication sounds: with fewer than five lines nothing
         ' changes, and blank lines keep their defaults.
         If sInput.Length >= 5 Then
