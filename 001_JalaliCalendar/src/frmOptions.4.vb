@@ -442,8 +442,8 @@ Partial Public Class frmOptions
 
         ' Writing back the parsed numbers stores them in normalized form, so "51.40" is kept as
         ' "51.4".
-        txtCityX.Text = x
-        txtCityY.Text = y
+        txtCityX.Text = x.ToString(System.Globalization.CultureInfo.InvariantCulture)
+        txtCityY.Text = y.ToString(System.Globalization.CultureInfo.InvariantCulture)
 
         'Add City to Collection
         City.City = txtCityName.Text
