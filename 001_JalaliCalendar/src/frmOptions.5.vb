@@ -122,10 +122,10 @@ Partial Public Class frmOptions
                     txtShowDoaSoundFile.Text = Result
                     ' strSoundDoa and strSoundAzan hold one entry per prayer in
                     ' chklistOughatAzanAlarm, indexed by the selected item.
-                    strSoundDoa(chklistOughatAzanAlarm.SelectedIndex) = txtShowDoaSoundFile.Text
+                    If chklistOughatAzanAlarm.SelectedIndex >= 0 Then strSoundDoa(chklistOughatAzanAlarm.SelectedIndex) = txtShowDoaSoundFile.Text
                 Case "btnBrowseAzan"
                     txtShowAzanSoundFile.Text = Result
-                    strSoundAzan(chklistOughatAzanAlarm.SelectedIndex) = txtShowAzanSoundFile.Text
+                    If chklistOughatAzanAlarm.SelectedIndex >= 0 Then strSoundAzan(chklistOughatAzanAlarm.SelectedIndex) = txtShowAzanSoundFile.Text
             End Select
 
             fd.Dispose()
@@ -141,6 +141,7 @@ Partial Public Class frmOptions
         fd.ShowNewFolderButton = True
 
         If fd.ShowDialog = Windows.Forms.DialogResult.OK = False Then
+            fd.Dispose()
             Exit Sub
         End If
 
@@ -259,6 +260,7 @@ Partial Public Class frmOptions
         fd.Title = "Open Backup File"
 
         If fd.ShowDialog = Windows.Forms.DialogResult.OK = False Then
+            fd.Dispose()
             Exit Sub
         End If
 
@@ -272,6 +274,7 @@ Partial Public Class frmOptions
         ' loaded.
         If LoadData.GetLength(0) < 4 Then
             MsgBox("فایل پشتیبان قابل بارگذاری نیست.", MsgBoxStyle.MsgBoxRtlReading + MsgBoxStyle.MsgBoxRight)
+            fd.Dispose()
             Exit Sub
         End If
 
@@ -311,6 +314,7 @@ Partial Public Class frmOptions
 
         ' Remembered for btnOkLoadBackUp_Click, which restores from this file's folder.
         strLoadedBackupPath = fd.FileName
+        fd.Dispose()
 
     End Sub
 
@@ -630,6 +634,7 @@ Partial Public Class frmOptions
             Dim si As New ProcessStartInfo(path, "/s")
             Process.Start(si)
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation)
         End Try
     End Sub
 
@@ -642,6 +647,7 @@ Partial Public Class frmOptions
             si.UseShellExecute = False
             Process.Start(si)
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation)
         End Try
     End Sub
 
