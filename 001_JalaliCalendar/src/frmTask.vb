@@ -47,6 +47,7 @@ Public Class frmTask
             With TaskParser
                 .TextFieldType = FileIO.FieldType.Delimited
                 .SetDelimiters("|")
+                .HasFieldsEnclosedInQuotes = False
                 While .EndOfData = False
                     'Process row
                     Try
@@ -136,7 +137,7 @@ Public Class frmTask
         ' previous value.
         cmbRepeatMode.SelectedIndex = 0
         cmbTaskPeriority.SelectedIndex = 0
-        cmbTaskCategory.SelectedText = ""
+        cmbTaskCategory.Text = ""
         lstTaskAtachment.Items.Clear()
         EditaTask = False
         EditedTaskKey = ""
@@ -397,6 +398,10 @@ Public Class frmTask
                 ' When an edit changes the schedule, the old item and its files are removed first.
                 ' With an unchanged key, the files are simply overwritten below.
                 If Not (key = EditedTaskKey) Then
+                    If livTask.Items.ContainsKey(key) Then
+                        MsgBox("وظیفه ای با این مشخصات زمانی وجود دارد.", vbMsgBoxRight Or vbMsgBoxRtlReading)
+                        Exit Sub
+                    End If
                     livTask.Items.RemoveByKey(EditedTaskKey)
                     If My.Computer.FileSystem.FileExists(GetMeTaskFolder() & EditedTaskKey & ".jcl") Then My.Computer.FileSystem.DeleteFile(GetMeTaskFolder() & EditedTaskKey & ".jcl")
                     If My.Computer.FileSystem.FileExists(GetMeTaskFolder() & EditedTaskKey & "-attachment.jcl") Then My.Computer.FileSystem.DeleteFile(GetMeTaskFolder() & EditedTaskKey & "-attachment.jcl")
