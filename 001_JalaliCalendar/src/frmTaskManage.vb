@@ -428,6 +428,10 @@ Public Class frmTaskManage
             ' A changed key would leave the old files behind under the old name, so they are
             ' deleted here. When the key is unchanged, the files are simply overwritten below.
             If TaskRepeatTime <> EditedTaskKey Then
+                If taskData.Contains(TaskRepeatTime) Then
+                    MsgBox("وظیفه ای با این مشخصات زمانی وجود دارد.", CType(MsgBoxStyle.MsgBoxRight Or MsgBoxStyle.MsgBoxRtlReading, MsgBoxStyle))
+                    Exit Sub
+                End If
                 If livTask.Items.ContainsKey(EditedTaskKey) Then livTask.Items.RemoveByKey(EditedTaskKey)
                 taskData.Remove(EditedTaskKey)
                 ' Failures to delete are ignored, so the edit still completes even if an old file
@@ -769,6 +773,7 @@ Public Class frmTaskManage
             newCatName = txtCatName.Text
             lstCatList.Items.Remove(lstCatList.SelectedItem)
             EditATaskCategory(oldCatName, newCatName)
+            EditingCategory = False
         Else
             If Not taskCategoryData.Contains(txtCatName.Text) Then
                 taskCategoryData.Add(txtCatName.Text, txtCatName.Text)
