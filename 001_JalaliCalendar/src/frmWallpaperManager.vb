@@ -88,7 +88,7 @@ Public Class frmWallpaperManager
     End Sub
 
     Private Sub SaveChanges()
-        If Me.cmbWallpaperPosiotionMode.SelectedIndex < 0 Then My.Settings.DesktopWallpaperImagePosition = 0
+        If Me.cmbWallpaperPosiotionMode.SelectedIndex < 0 Then My.Settings.DesktopWallpaperImagePosition = 0 Else _
         My.Settings.DesktopWallpaperImagePosition = Me.cmbWallpaperPosiotionMode.SelectedIndex
         My.Settings.DesktopWallpaperChangeInterval = Convert.ToInt32(Me.nudInterval.Value)
 
@@ -270,7 +270,7 @@ Public Class frmWallpaperManager
         If Me.livFiles.SelectedItems.Count <= 0 Or Me.livFiles.SelectedItems.Count > 1 Then Return
 
         Dim FicName As String = Me.livFiles.SelectedItems(0).Tag
-        Dim img As Image
+        Dim img As Image = Nothing
         Try
             ' The image is copied into a new Bitmap and the loaded one is disposed, so the preview
             ' does not keep the file open. An image that cannot be read leaves the preview blank.
@@ -301,6 +301,8 @@ Public Class frmWallpaperManager
 
         Catch ex As Exception
 
+        Finally
+            If img IsNot Nothing Then img.Dispose()
         End Try
 
 
