@@ -280,6 +280,7 @@ Public Class frmMain
 
             End If
         Catch ex As Exception
+            MsgBox("تاریخ نامعتبر است.", MsgBoxStyle.MsgBoxRight + MsgBoxStyle.MsgBoxRtlReading, "تاریخ نامعتبر")
             Exit Sub
         End Try
         ' "#,0" adds the current culture's group separator, so 1500 appears as 1,500.
@@ -311,7 +312,7 @@ Public Class frmMain
             Exit Sub
         End Try
         ' Only coarse range checks are done here. An impossible day for the month makes the Date
-        ' constructor below throw, and the empty Catch then leaves lblAddDateResult unchanged.
+        ' constructor below throw, and the Catch then reports it with a message.
         If myYear <= 0 Or myYear > 9000 Then
             MsgBox("تاریخ نامعتبر است.", MsgBoxStyle.MsgBoxRight + MsgBoxStyle.MsgBoxRtlReading, "تاریخ نامعتبر")
             masktxtAddDate.Focus()
@@ -369,7 +370,7 @@ Public Class frmMain
                     lblAddDateResult.Text = resultTime
                 Case 2  'قمری
                     ' The fields are read in the lunar calendar. A day that does not exist in that
-                    ' month throws, and the empty Catch then keeps the previous result.
+                    ' month throws, and the Catch then reports it with a message.
                     resultdate = New Date(myYear, myMonth, myDay, MyHijriCalendar)
                     resultTime = ConvertFunctions.WeekDayName(resultdate.DayOfWeek) & " " & myYear.ToString & "/" & myMonth.ToString & "/" & myDay.ToString
                     resultTime &= " بعلاوه " & nudAddToDate.Value.ToString & " " & cmbDateInterval.SelectedItem.ToString & ":" & vbNewLine
@@ -385,7 +386,8 @@ Public Class frmMain
                     lblAddDateResult.Text = resultTime
             End Select
         Catch ex As Exception
-
+            MsgBox("تاریخ نامعتبر است.", MsgBoxStyle.MsgBoxRight + MsgBoxStyle.MsgBoxRtlReading, "تاریخ نامعتبر")
+            masktxtAddDate.Focus()
         End Try
     End Sub
 
@@ -426,8 +428,7 @@ Public Class frmMain
             Exit Sub
         End Try
         ' Only coarse range checks are done here. An impossible day for the chosen calendar makes
-        ' the Date constructor below throw, and the empty Catch then leaves lblSimpleConvertResult
-        ' unchanged.
+        ' the Date constructor below throw, and the Catch then reports it with a message.
         If myYear <= 0 Or myYear > 9000 Then
             MsgBox("تاریخ نامعتبر است.", MsgBoxStyle.MsgBoxRight + MsgBoxStyle.MsgBoxRtlReading, "تاریخ نامعتبر")
             masktxtSimpleConvertdate.Focus()
@@ -469,7 +470,8 @@ Public Class frmMain
                     lblSimpleConvertResult.Text = resultTime
             End Select
         Catch ex As Exception
-
+            MsgBox("تاریخ نامعتبر است.", MsgBoxStyle.MsgBoxRight + MsgBoxStyle.MsgBoxRtlReading, "تاریخ نامعتبر")
+            masktxtSimpleConvertdate.Focus()
         End Try
     End Sub
 
