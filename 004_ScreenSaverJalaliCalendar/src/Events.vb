@@ -73,6 +73,12 @@ Module Events
                     EventsData.Add(eventRec, eventRec.strKey)
                 Catch ex As Microsoft.VisualBasic.FileIO.MalformedLineException
 
+                Catch ex As IndexOutOfRangeException
+
+                Catch ex As InvalidCastException
+
+                Catch ex As System.IO.FileNotFoundException
+
                 End Try
             End While
         End Using
