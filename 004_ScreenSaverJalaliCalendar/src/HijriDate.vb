@@ -131,7 +131,7 @@ Module HijriDate
                     gotIt = True
                     Exit For
                 End If
-                If repeatNumber = DateDiff(DateInterval.Day, maxDate, theDate) Then
+                If i = InRowStr.GetLength(0) - 2 AndAlso DateDiff(DateInterval.Day, maxDate, theDate) = 0 Then
                     Dim HijriPart As String() = Split(w2(0), "/")
                     tmpRecord.Year = CInt(HijriPart(0))
                     tmpRecord.Month = CInt(HijriPart(1))
@@ -140,7 +140,7 @@ Module HijriDate
                     gotIt = True
                     Exit For
                 End If
-                If repeatNumber < DateDiff(DateInterval.Day, minDate, maxDate) Then
+                If repeatNumber > 0 AndAlso repeatNumber < DateDiff(DateInterval.Day, minDate, maxDate) Then
                     'بین min وماکس
                     Dim HijriPart As String() = Split(w1(0), "/")
                     tmpRecord.Year = CInt(HijriPart(0))
