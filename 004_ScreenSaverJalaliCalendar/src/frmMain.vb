@@ -181,6 +181,10 @@ Public Class frmMain
          ' Each row advances by its own font height, so today's row may be taller than the others.
          iTopPosY = iTopPosY + graphicTemp.MeasureString("خرداد", iFont, New PointF(50, iTopPosY), txtFormat).Height
       Next
+      theFontBrush.Dispose()
+      iTodayBrush.Dispose()
+      iSecondBrush.Dispose()
+      txtFormat.Dispose()
    End Sub
    Private Sub MakePicture(ByVal curr As Integer)
       If My.Computer.FileSystem.FileExists(lstPictures.Items(curr)) Then
@@ -197,6 +201,7 @@ Public Class frmMain
          Dim grafp As Graphics = Graphics.FromImage(bmp)
          Dim br As SolidBrush = New SolidBrush(Color.Black)
          grafp.FillRectangle(br, 0, 0, sizeMain.Width, sizeMain.Height)
+         br.Dispose()
          Dim newSize As Rectangle
          Dim relation, relation1 As Single
          ' Scales the picture to fit inside the screen, keeping its aspect ratio and centring it
@@ -214,7 +219,9 @@ Public Class frmMain
          newSize.Y = (sizeMain.Height - newSize.Height) / 2
          grafp.DrawImage(img, newSize.X, newSize.Y, newSize.Width, newSize.Height)
          MakeCal(grafp)
+         Dim oldImg As Image = picBox.Image
          picBox.Image = bmp
+         If oldImg IsNot Nothing Then oldImg.Dispose()
          img.Dispose()
          img = Nothing
          grafp.Dispose()
