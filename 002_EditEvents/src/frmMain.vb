@@ -50,7 +50,7 @@ Public Class frmMain
                     ' built from the combo box indices.
                     OneEvent.strKey = currentRow(0) & "," & currentRow(1) & "," & currentRow(2)
                     ' Fields must convert with CType, such as "True" or "False" as written by
-                    ' SaveEventsList. The catch below handles only MalformedLineException.
+                    ' SaveEventsList, or the line is skipped.
                     OneEvent.Isholiday = CType(currentRow(3), Boolean)
                     OneEvent.NotShow = CType(currentRow(4), Boolean)
 
@@ -68,6 +68,10 @@ Public Class frmMain
                     EventsData.Add(OneEvent, OneEvent.strKey)
 
                 Catch ex As Microsoft.VisualBasic.FileIO.MalformedLineException
+                    Continue While
+                Catch ex As IndexOutOfRangeException
+                    Continue While
+                Catch ex As InvalidCastException
                     Continue While
                 End Try
             End While
