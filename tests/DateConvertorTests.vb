@@ -128,10 +128,12 @@ Public Class DateConvertorTests
         f.btnSimpleConvert.PerformClick()
         Assert.Equal("تاریخ خورشیدی: چهارشنبه 1403/1/1" & vbNewLine & "تاریخ میلادی: چهارشنبه 2024/3/20" & vbNewLine & "تاریخ قمری: چهارشنبه 1445/9/11", f.lblSimpleConvertResult.Text)
 
-        f.masktxtSimpleConvertdate.Text = "1403/13/01"
-        Using d As New Dialogs
-            f.btnSimpleConvert.PerformClick()
-            Assert.Equal({"تاریخ نامعتبر است."}, d.Texts)
-        End Using
+        For Each invalid In {"1403/13/01", "1403/07/31"}
+            f.masktxtSimpleConvertdate.Text = invalid
+            Using d As New Dialogs
+                f.btnSimpleConvert.PerformClick()
+                Assert.Equal({"تاریخ نامعتبر است."}, d.Texts)
+            End Using
+        Next
     End Sub
 End Class

@@ -85,6 +85,8 @@ Public Class HostTests
             Assert.Contains("9.9.9", about.txtUpdateDescription.Text)
             Assert.Contains("faster", about.txtUpdateDescription.Text)
             Assert.Equal("http://example.com/new", about.btnGotoDownloadPage.Tag)
+            Assert.Empty(check("ver=9.9.9"))
+            Assert.True(about.btnGotoDownloadPage.Visible)
 
             Dim v = GetType(frmAbout).Assembly.GetName().Version
             Assert.Equal({"نگارش جدیدی موجود نیست."}, check("ver=" & v.Major & "." & v.Minor & "." & v.Build & vbCrLf))

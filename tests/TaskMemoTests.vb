@@ -28,6 +28,8 @@ Public Class TaskMemoTests
     Public Sub ATaskIsSavedToTheTaskFolderAndReadBack()
         Calendar.Main()
         Dim key = NewWeeklyTask("friday", 6, 9)
+        ' Neither today's nor tomorrow's, so that the alarm test does not meet it.
+        Dim quoted = NewWeeklyTask("""Quoted"" call", (ShamsiDate.To_Hejri(Date.Today).Weekday_ + 3) Mod 7, 8)
         Assert.Equal("details of friday", File.ReadAllText(Path.Combine(Calendar.Data, "Task", key & ".jcl")))
 
         Functions.taskData.Clear()
@@ -40,17 +42,27 @@ Public Class TaskMemoTests
         Assert.Equal("09:30", t.RepeatTime)
         Assert.Equal("-", t.EndDate)
         Assert.Equal(">url: http://example.com/friday", t.Attachments)
+        Assert.Equal("""Quoted"" call", CType(Functions.taskData(quoted), Functions.TaskRecord).Title)
     End Sub
 
     <Fact>
     Public Sub ATaskIsEditedGivenAnIconRecategorisedAndDeleted()
         Calendar.Main()
         Dim key = NewWeeklyTask("draft", 3, 7)
+        Dim other = NewWeeklyTask("other", 4, 7)
         Dim f = MyProject.Forms.frmTaskManage
         f.Show()
         f.livTask.Items(key).Selected = True
         f.btnEditTask.PerformClick()
         Assert.Equal("draft", f.txtTaskTitle.Text)
+        ' Moved onto the other task's schedule, the edit is refused and the other task stays.
+        f.cmbRepeatWeekday.SelectedIndex = 4
+        Using d As New Dialogs
+            f.cmdSaveNewTask.PerformClick()
+            Assert.Equal({"وظیفه ای با این مشخصات زمانی وجود دارد."}, d.Texts)
+        End Using
+        Assert.Equal("other", CType(Functions.taskData(other), Functions.TaskRecord).Title)
+        f.cmbRepeatWeekday.SelectedIndex = 3
         f.txtTaskTitle.Text = "final"
         Calendar.Raise(f.lblTaskIcon, "OnClick")
         Dim icon = f.flowPanleTaskIcons.Controls.Cast(Of PictureBox)().Last()
@@ -71,11 +83,13 @@ Public Class TaskMemoTests
         Assert.Equal("", CType(Functions.taskData(key), Functions.TaskRecord).Category)
         f.btnBackFromCategoryManager.PerformClick()
 
-        f.livTask.SelectedItems.Clear()
-        f.livTask.Items(key).Selected = True
-        Using d As New Dialogs(DialogResult.Yes)
-            f.btnDeleteTask.PerformClick()
-        End Using
+        For Each deleted In {key, other}
+            f.livTask.SelectedItems.Clear()
+            f.livTask.Items(deleted).Selected = True
+            Using d As New Dialogs(DialogResult.Yes)
+                f.btnDeleteTask.PerformClick()
+            End Using
+        Next
         f.Close()
         Assert.False(Functions.taskData.Contains(key))
         Assert.False(File.Exists(Path.Combine(Calendar.Data, "Task", key & ".jcl")))
