@@ -1,8 +1,5 @@
-Imports JalaliCalendar.TaskTime
 Imports System.Drawing.Drawing2D
 Imports System.Drawing.Printing
-
-Imports JalaliCalendar.AppCustomConfig
 
 Partial Public Class frmCalendar
     Inherits System.Windows.Forms.Form

@@ -1,4 +1,3 @@
-Imports ShamsiDate
 Imports System.Timers
 
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
