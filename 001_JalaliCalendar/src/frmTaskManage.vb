@@ -363,32 +363,32 @@ Public Class frmTaskManage
         ' checked only for a bounded repeat. An end date equal to the start date is accepted.
         If nudEndYear.Enabled Then
             If nudEndYear.Value < nudStartYear.Value Then
-                MsgBox("تاریخ پایان کوچکتر از تاریخ شروع است.", CType(MsgBoxStyle.MsgBoxRight Or MsgBoxStyle.MsgBoxRtlReading, MsgBoxStyle))
+                MsgBox("تاریخ پایان کوچکتر از تاریخ شروع است.", MsgBoxStyle.MsgBoxRight Or MsgBoxStyle.MsgBoxRtlReading)
                 Exit Sub
             ElseIf nudEndYear.Value = nudStartYear.Value Then
                 If nudEndMonth.Value < nudStartMonth.Value Then
-                    MsgBox("تاریخ پایان کوچکتر از تاریخ شروع است.", CType(MsgBoxStyle.MsgBoxRight Or MsgBoxStyle.MsgBoxRtlReading, MsgBoxStyle))
+                    MsgBox("تاریخ پایان کوچکتر از تاریخ شروع است.", MsgBoxStyle.MsgBoxRight Or MsgBoxStyle.MsgBoxRtlReading)
                     Exit Sub
                 ElseIf nudEndMonth.Value = nudStartMonth.Value Then
                     If nudEndDay.Value < nudStartDay.Value Then
-                        MsgBox("تاریخ پایان کوچکتر از تاریخ شروع است.", CType(MsgBoxStyle.MsgBoxRight Or MsgBoxStyle.MsgBoxRtlReading, MsgBoxStyle))
+                        MsgBox("تاریخ پایان کوچکتر از تاریخ شروع است.", MsgBoxStyle.MsgBoxRight Or MsgBoxStyle.MsgBoxRtlReading)
                         Exit Sub
                     End If
                 End If
             End If
         End If
         If txtTaskTitle.Text.Length = 0 Then
-            MsgBox("لطفا عنوان وظیفه را وارد کنید.", CType(MsgBoxStyle.MsgBoxRight Or MsgBoxStyle.MsgBoxRtlReading, MsgBoxStyle))
+            MsgBox("لطفا عنوان وظیفه را وارد کنید.", MsgBoxStyle.MsgBoxRight Or MsgBoxStyle.MsgBoxRtlReading)
             Exit Sub
         End If
         ' This is checked before the key or any file is touched, so a rejected title leaves the
         ' list and the collections unchanged.
         If InStr(txtTaskTitle.Text, "|") > 0 Or InStr(txtTaskTitle.Text, "/") > 0 Then
-            MsgBox("شما مجاز به استفاده از کاراکترهای / و | در عنوان وظیفه نیستید.", CType(MsgBoxStyle.MsgBoxRight Or MsgBoxStyle.MsgBoxRtlReading, MsgBoxStyle))
+            MsgBox("شما مجاز به استفاده از کاراکترهای / و | در عنوان وظیفه نیستید.", MsgBoxStyle.MsgBoxRight Or MsgBoxStyle.MsgBoxRtlReading)
             Exit Sub
         End If
         If InStr(cmbTaskCategory.Text, "|") > 0 Or InStr(cmbTaskCategory.Text, "/") > 0 Then
-            MsgBox("شما مجاز به استفاده از کاراکترهای / و | در دسته وظیفه نیستید.", CType(MsgBoxStyle.MsgBoxRight Or MsgBoxStyle.MsgBoxRtlReading, MsgBoxStyle))
+            MsgBox("شما مجاز به استفاده از کاراکترهای / و | در دسته وظیفه نیستید.", MsgBoxStyle.MsgBoxRight Or MsgBoxStyle.MsgBoxRtlReading)
             Exit Sub
         End If
         ' The task key is built from the repeat mode, the start date and the time, and it is also
@@ -421,7 +421,7 @@ Public Class frmTaskManage
             ' Two tasks with the same mode, dates, time and repeat day would get the same key, so
             ' a new one is refused instead of overwriting the old one.
             If taskData.Contains(TaskRepeatTime) Then
-                MsgBox("وظیفه ای با این مشخصات زمانی وجود دارد.", CType(MsgBoxStyle.MsgBoxRight Or MsgBoxStyle.MsgBoxRtlReading, MsgBoxStyle))
+                MsgBox("وظیفه ای با این مشخصات زمانی وجود دارد.", MsgBoxStyle.MsgBoxRight Or MsgBoxStyle.MsgBoxRtlReading)
                 Exit Sub
             End If
         Else
@@ -429,7 +429,7 @@ Public Class frmTaskManage
             ' deleted here. When the key is unchanged, the files are simply overwritten below.
             If TaskRepeatTime <> EditedTaskKey Then
                 If taskData.Contains(TaskRepeatTime) Then
-                    MsgBox("وظیفه ای با این مشخصات زمانی وجود دارد.", CType(MsgBoxStyle.MsgBoxRight Or MsgBoxStyle.MsgBoxRtlReading, MsgBoxStyle))
+                    MsgBox("وظیفه ای با این مشخصات زمانی وجود دارد.", MsgBoxStyle.MsgBoxRight Or MsgBoxStyle.MsgBoxRtlReading)
                     Exit Sub
                 End If
                 If livTask.Items.ContainsKey(EditedTaskKey) Then livTask.Items.RemoveByKey(EditedTaskKey)
@@ -621,7 +621,7 @@ Public Class frmTaskManage
     Private Sub btnDeleteTask_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnDeleteTask.Click
         Dim Resp As MsgBoxResult
         If livTask.SelectedItems.Count = 0 Then Exit Sub
-        Resp = MsgBox("آیا مطمئن هستید؟", CType(vbYesNo Or MsgBoxStyle.MsgBoxRight Or MsgBoxStyle.MsgBoxRtlReading, MsgBoxStyle), "حذف وظیفه")
+        Resp = MsgBox("آیا مطمئن هستید؟", vbYesNo Or MsgBoxStyle.MsgBoxRight Or MsgBoxStyle.MsgBoxRtlReading, "حذف وظیفه")
         If Resp = vbYes Then DeleteATask()
     End Sub
     Private Sub btnGotoNewTask_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnGotoNewTask.Click
@@ -698,35 +698,35 @@ Public Class frmTaskManage
         ' Only one system action is allowed per task. Each of these menu handlers checks all five
         ' markers before adding its own.
         If lstTaskAtachment.Items.Contains(">sys: shutdown") Or lstTaskAtachment.Items.Contains(">sys: logoff") Or lstTaskAtachment.Items.Contains(">sys: standby") Or lstTaskAtachment.Items.Contains(">sys: hibernate") Or lstTaskAtachment.Items.Contains(">sys: restart") Then
-            MsgBox("یک پیوست از نوع سیستمی در لیست موجود است.", CType(MsgBoxStyle.MsgBoxRight Or MsgBoxStyle.MsgBoxRtlReading, MsgBoxStyle), "پیوست")
+            MsgBox("یک پیوست از نوع سیستمی در لیست موجود است.", MsgBoxStyle.MsgBoxRight Or MsgBoxStyle.MsgBoxRtlReading, "پیوست")
             Exit Sub
         End If
         lstTaskAtachment.Items.Add(">sys: shutdown")
     End Sub
     Private Sub ContextMenuItemSystemRestart_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ContextMenuItemSystemRestart.Click
         If lstTaskAtachment.Items.Contains(">sys: shutdown") Or lstTaskAtachment.Items.Contains(">sys: logoff") Or lstTaskAtachment.Items.Contains(">sys: standby") Or lstTaskAtachment.Items.Contains(">sys: hibernate") Or lstTaskAtachment.Items.Contains(">sys: restart") Then
-            MsgBox("یک پیوست از نوع سیستمی در لیست موجود است.", CType(MsgBoxStyle.MsgBoxRight Or MsgBoxStyle.MsgBoxRtlReading, MsgBoxStyle), "پیوست")
+            MsgBox("یک پیوست از نوع سیستمی در لیست موجود است.", MsgBoxStyle.MsgBoxRight Or MsgBoxStyle.MsgBoxRtlReading, "پیوست")
             Exit Sub
         End If
         lstTaskAtachment.Items.Add(">sys: restart")
     End Sub
     Private Sub ContextMenuItemSystemStandby_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ContextMenuItemSystemStandby.Click
         If lstTaskAtachment.Items.Contains(">sys: shutdown") Or lstTaskAtachment.Items.Contains(">sys: logoff") Or lstTaskAtachment.Items.Contains(">sys: standby") Or lstTaskAtachment.Items.Contains(">sys: hibernate") Or lstTaskAtachment.Items.Contains(">sys: restart") Then
-            MsgBox("یک پیوست از نوع سیستمی در لیست موجود است.", CType(MsgBoxStyle.MsgBoxRight Or MsgBoxStyle.MsgBoxRtlReading, MsgBoxStyle), "پیوست")
+            MsgBox("یک پیوست از نوع سیستمی در لیست موجود است.", MsgBoxStyle.MsgBoxRight Or MsgBoxStyle.MsgBoxRtlReading, "پیوست")
             Exit Sub
         End If
         lstTaskAtachment.Items.Add(">sys: standby")
     End Sub
     Private Sub ContextMenuItemSystemLogoff_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ContextMenuItemSystemLogoff.Click
         If lstTaskAtachment.Items.Contains(">sys: shutdown") Or lstTaskAtachment.Items.Contains(">sys: logoff") Or lstTaskAtachment.Items.Contains(">sys: standby") Or lstTaskAtachment.Items.Contains(">sys: hibernate") Or lstTaskAtachment.Items.Contains(">sys: restart") Then
-            MsgBox("یک پیوست از نوع سیستمی در لیست موجود است.", CType(MsgBoxStyle.MsgBoxRight Or MsgBoxStyle.MsgBoxRtlReading, MsgBoxStyle), "پیوست")
+            MsgBox("یک پیوست از نوع سیستمی در لیست موجود است.", MsgBoxStyle.MsgBoxRight Or MsgBoxStyle.MsgBoxRtlReading, "پیوست")
             Exit Sub
         End If
         lstTaskAtachment.Items.Add(">sys: logoff")
     End Sub
     Private Sub ContextMenuItemSystemHibernate_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ContextMenuItemSystemHibernate.Click
         If lstTaskAtachment.Items.Contains(">sys: shutdown") Or lstTaskAtachment.Items.Contains(">sys: logoff") Or lstTaskAtachment.Items.Contains(">sys: standby") Or lstTaskAtachment.Items.Contains(">sys: hibernate") Or lstTaskAtachment.Items.Contains(">sys: restart") Then
-            MsgBox("یک پیوست از نوع سیستمی در لیست موجود است.", CType(MsgBoxStyle.MsgBoxRight Or MsgBoxStyle.MsgBoxRtlReading, MsgBoxStyle), "پیوست")
+            MsgBox("یک پیوست از نوع سیستمی در لیست موجود است.", MsgBoxStyle.MsgBoxRight Or MsgBoxStyle.MsgBoxRtlReading, "پیوست")
             Exit Sub
         End If
         lstTaskAtachment.Items.Add(">sys: hibernate")
@@ -758,13 +758,13 @@ Public Class frmTaskManage
             Exit Sub
         End If
         If InStr(txtCatName.Text, "|") > 0 Or InStr(txtCatName.Text, "/") > 0 Then
-            MsgBox("شما مجاز به استفاده از کاراکترهای / و | در دسته وظیفه نیستید.", CType(MsgBoxStyle.MsgBoxRight Or MsgBoxStyle.MsgBoxRtlReading, MsgBoxStyle))
+            MsgBox("شما مجاز به استفاده از کاراکترهای / و | در دسته وظیفه نیستید.", MsgBoxStyle.MsgBoxRight Or MsgBoxStyle.MsgBoxRtlReading)
             Exit Sub
         End If
         ' The name must differ from every listed category. In edit mode, saving a name unchanged
         ' is refused as a duplicate.
         If lstCatList.Items.Contains(txtCatName.Text) Then
-            MsgBox("دسته ای با این نام در لیست دسته ها موجود است.", CType(MsgBoxStyle.MsgBoxRight Or MsgBoxStyle.MsgBoxRtlReading, MsgBoxStyle))
+            MsgBox("دسته ای با این نام در لیست دسته ها موجود است.", MsgBoxStyle.MsgBoxRight Or MsgBoxStyle.MsgBoxRtlReading)
             Exit Sub
         End If
         If EditingCategory Then
