@@ -296,8 +296,6 @@ Public Class frmWallpaperManager
             Me.picPreview.Image = bm
 
             Me.lblImageDescription.Text = imgWidth.ToString & " x " & imgHeight.ToString
-            img.Dispose()
-            img = Nothing
 
         Catch ex As Exception
 
